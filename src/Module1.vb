@@ -45,9 +45,11 @@ Module Module1
         ''' <summary>
         ''' Elements are Long, 64-bit signed integers. The field is declared without a size, so b is
         ''' Nothing in a new IntBuff. It must be given storage with ReDim or an array assignment
-        ''' before indexing or reading b.Length; otherwise a NullReferenceException results.
+        ''' before indexing or reading b.Length; otherwise a NullReferenceException results. It is
+        ''' marshalled to hapi.dll as LIntBuff elements held inline, so give it that many,
+        ''' ReDim b(LIntBuff - 1), before passing it.
         ''' </summary>
-        Dim b() As Long
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=LIntBuff)> Dim b() As Long
     End Structure
     ''' <summary>
     ''' Floating-point counterpart of IntBuff with the same value semantics: copying the structure
@@ -57,9 +59,10 @@ Module Module1
         ''' <summary>
         ''' As with IntBuff, b starts as Nothing and must be allocated before the first read or
         ''' write. Once allocated, the elements are 0.0. ReDim Preserve keeps existing values when
-        ''' the array grows, while a plain ReDim discards them.
+        ''' the array grows, while a plain ReDim discards them. It is marshalled as LDblBuff elements
+        ''' held inline, so give it that many before passing it.
         ''' </summary>
-        Dim b() As Double
+        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=LDblBuff)> Dim b() As Double
     End Structure
 
     ''' <summary>
