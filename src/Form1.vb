@@ -44,8 +44,7 @@ Public Class Form1
 
     Private Sub QueryButton_Click(sender As Object, e As EventArgs) Handles QueryButton.Click
         Report("? " & CommandBox.Text)
-        Dim answer = hbQueryTxt(CommandBox.Text)
-        Report(If(answer, HostError()))
+        Report(If(hbQueryTxt(CommandBox.Text), HostError()))
     End Sub
 
     ''' <summary>
